@@ -1,7 +1,6 @@
 Imports iTextSharp.text.pdf
 Imports System.IO
 Imports iTextSharp.text
-Imports iTextSharp.text.exceptions
 ''' <summary>
 ''' Dialog that adds or removes the open password of the PDF in Form1's current grid row, then sets
 ''' that row's column 4 flag to "是" or "否".
@@ -81,7 +80,9 @@ Public Class PDF密码
     Public Function 删密码(ByVal filePath As String, ByVal oldOpenPassword As String) As Boolean
         Dim tempFile As String = Path.GetTempFileName()
         Try
-            ' A wrong password throws here and is reported by the Catch below.
+            ' The user password alone lets PdfCopy read the pages; a wrong password still throws here
+            ' and is reported by the Catch below.
+            PdfReader.AllowOpenWithFullPermissions = True
             Using reader As New PdfReader(filePath, System.Text.Encoding.ASCII.GetBytes(oldOpenPassword))
                 Using doc As New Document()
                     Using fs As New FileStream(tempFile, FileMode.Create)
