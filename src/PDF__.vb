@@ -22,11 +22,11 @@ Public Class PDF密码
 
         Try
             ' Opens without a password first; if that throws, it retries with the typed password
-            ' as ASCII bytes.
+            ' in the same bytes that SetEncryption makes of it.
             Try
                 reader = New PdfReader(filePath)
             Catch
-                reader = New PdfReader(filePath, System.Text.Encoding.ASCII.GetBytes(openPassword))
+                reader = New PdfReader(filePath, DocWriter.GetIsoBytes(openPassword))
             End Try
 
             Using fs As New FileStream(tempOutputFile, FileMode.Create, FileAccess.Write)
@@ -83,7 +83,7 @@ Public Class PDF密码
             ' The user password alone lets PdfCopy read the pages; a wrong password still throws here
             ' and is reported by the Catch below.
             PdfReader.AllowOpenWithFullPermissions = True
-            Using reader As New PdfReader(filePath, System.Text.Encoding.ASCII.GetBytes(oldOpenPassword))
+            Using reader As New PdfReader(filePath, DocWriter.GetIsoBytes(oldOpenPassword))
                 Using doc As New Document()
                     Using fs As New FileStream(tempFile, FileMode.Create)
                         ' PdfCopy copies pages without encryption, so the result has no password.
