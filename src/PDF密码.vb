@@ -90,10 +90,8 @@ Public Class PDF密码
                         ' Pages are numbered from 1.
                         Using writer As New PdfCopy(doc, fs)
                             doc.Open()
-                            Dim numberOfPages As Integer = reader.NumberOfPages
-                            For i As Integer = 1 To numberOfPages
-                                Dim page As PdfImportedPage = writer.GetImportedPage(reader, i)
-                                writer.AddPage(page)
+                            For i As Integer = 1 To reader.NumberOfPages
+                                writer.AddPage(writer.GetImportedPage(reader, i))
                             Next
                             doc.Close()
                         End Using
